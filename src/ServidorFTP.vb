@@ -11,7 +11,7 @@ Public Class ServidorFTP
     ''' Defaults are no encryption, non-passive mode, a timeout of 20000 and 3 retries; every value
     ''' is stored as passed, with no null or range checks.
     ''' </summary>
-    Public Sub New(Servidor As String, Puerto As Integer, Usuario As String, Contraseña As String, Optional Seguridad As SeguridadFTP = SeguridadFTP.Ninguna, Optional Pasivo As Boolean = False, Optional ByVal timeout As Integer = 20000, Optional ByVal Reintentos As Integer = 3)
+    Public Sub New(Servidor As String, Puerto As Integer, Usuario As String, Contraseña As String, Optional Seguridad As SeguridadFTP = SeguridadFTP.Ninguna, Optional Pasivo As Boolean = False, Optional timeout As Integer = 20000, Optional Reintentos As Integer = 3)
         Me.Servidor = Servidor
         Me.Puerto = Puerto
         Me.Seguridad = Seguridad
